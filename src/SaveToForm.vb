@@ -76,9 +76,9 @@ Public Class SaveToForm
     End Sub
 
     Private Sub AcceptDialogButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcceptDialogButton.Click
+        ' Closes the modal dialog without a Close() call, which would raise FormClosing twice
+        ' under Mono and close the dialog that a failed check kept open.
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-
-        Me.Close()
     End Sub
 
     Private Sub CancelDialogButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelDialogButton.Click

@@ -140,8 +140,9 @@ Public Class SearchUrlForm
     End Sub
 
     Private Sub AcceptDialogButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcceptDialogButton.Click
+        ' Setting DialogResult closes the modal dialog; a Close() beside it raises FormClosing a
+        ' second time under Mono, which closes the dialog that a failed check kept open.
         Me.DialogResult = Windows.Forms.DialogResult.OK
-        Me.Close()
     End Sub
 
     Private Sub CancelDialogButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelDialogButton.Click

@@ -117,7 +117,7 @@ Namespace BackEnd
       If Not Me.IsDocumentLink Then Throw New InvalidOperationException("URI is no document link")
 
       Return New HttpWebCrawlerUri(
-        Me.GetComponents(UriComponents.Scheme Or UriComponents.Host Or UriComponents.Path, UriFormat.Unescaped).Replace(Me.LinkedDocumentFileName, String.Empty),
+        Me.GetComponents(UriComponents.Scheme Or UriComponents.Host Or UriComponents.Port Or UriComponents.Path, UriFormat.Unescaped).Replace(Me.LinkedDocumentFileName, String.Empty),
             UriKind.RelativeOrAbsolute)
 
     End Function
@@ -148,9 +148,9 @@ Namespace BackEnd
 
       Dim absoluteUriStr As String
       If Me.OriginalString.IndexOf("/") = 0 Then
-        absoluteUriStr = rootUri.GetComponents(UriComponents.Scheme Or UriComponents.Host, UriFormat.Unescaped) + Me.OriginalString
+        absoluteUriStr = rootUri.GetComponents(UriComponents.Scheme Or UriComponents.Host Or UriComponents.Port, UriFormat.Unescaped) + Me.OriginalString
       Else
-        absoluteUriStr = rootUri.GetComponents(UriComponents.Scheme Or UriComponents.Host Or UriComponents.Path, UriFormat.Unescaped) + "./" + Me.OriginalString
+        absoluteUriStr = rootUri.GetComponents(UriComponents.Scheme Or UriComponents.Host Or UriComponents.Port Or UriComponents.Path, UriFormat.Unescaped) + "./" + Me.OriginalString
       End If
       Return New HttpWebCrawlerUri(absoluteUriStr, UriKind.Absolute)
 
