@@ -49,7 +49,8 @@ Public Class CleanUpDimensionsForm
         ' Combo index 0/1 becomes enum value 1/2, so "Greater than" at index 1 stores 2; the item
         ' order must follow the enum.
         _acceptedMatchOperator = CType(MatchOperatorComboBox.SelectedIndex + 1, DimensionMatchOperator)
-        ' Parse throws on empty text; UpdateControls keeps OK disabled while either box is empty.
+        ' Parse throws on text that is no Int32; UpdateControls keeps OK disabled while either box
+        ' holds such text, as a pasted word, a fraction or a number too large.
         _acceptedWidth = Int32.Parse(WidthTextBox.Text)
         _acceptedHeight = Int32.Parse(HeightTextBox.Text)
     End Sub
@@ -61,7 +62,7 @@ Public Class CleanUpDimensionsForm
     End Sub
 
     Sub UpdateControls()
-        AcceptDialogButton.Enabled = Not (String.IsNullOrEmpty(WidthTextBox.Text) OrElse String.IsNullOrEmpty(HeightTextBox.Text))
+        AcceptDialogButton.Enabled = Int32.TryParse(WidthTextBox.Text, Nothing) AndAlso Int32.TryParse(HeightTextBox.Text, Nothing)
     End Sub
 
 #End Region

@@ -113,6 +113,7 @@ Public Class MainForm
 
         If ImageSearchResultControl.ImagesToLoad > 0 Then
             If MessageBox.Show("Not all images have been loaded yet and will not be saved." & vbNewLine & vbNewLine & "Do you want to continue anyway?", Me.Text, MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation) = Windows.Forms.DialogResult.No Then
+                cleanUpDimensionsForm.Dispose()
                 Return
             End If
         End If
@@ -122,6 +123,7 @@ Public Class MainForm
             ImageSearchResultControl.CleanUpDimensions(cleanUpDimensionsForm.AcceptedWidth, cleanUpDimensionsForm.AcceptedHeight, cleanUpDimensionsForm.AcceptedMatchOperator)
             Me.Enabled = True
         End If
+        cleanUpDimensionsForm.Dispose()
     End Sub
 
     Private Sub CleanUpExtensionsMenuItem_Click(sender As Object, e As EventArgs) Handles CleanUpExtensionsMenuItem.Click
@@ -138,6 +140,7 @@ Public Class MainForm
             ImageSearchResultControl.CleanUpExtensions(cleanUpExtensionsForm.AcceptedExtensions, cleanUpExtensionsForm.AcceptedMatchOperator)
             Me.Enabled = True
         End If
+        cleanUpExtensionsForm.Dispose()
     End Sub
 
     Private Sub CleanUpHostsMenuItem_Click(sender As Object, e As EventArgs) Handles CleanUpHostsMenuItem.Click
@@ -154,6 +157,7 @@ Public Class MainForm
             ImageSearchResultControl.CleanUpHosts(cleanUpHostsForm.AcceptedHosts, cleanUpHostsForm.AcceptedMatchOperator)
             Me.Enabled = True
         End If
+        cleanUpHostsForm.Dispose()
     End Sub
 
     Private Sub RestoreResultsMenuItem_Click(sender As Object, e As EventArgs) Handles RestoreResultsMenuItem.Click
@@ -172,6 +176,7 @@ Public Class MainForm
         ' Display about form
         Dim aboutForm As New AboutForm()
         aboutForm.ShowDialog(Me)
+        aboutForm.Dispose()
     End Sub
 
     Private Sub MainForm_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing

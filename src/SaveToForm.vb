@@ -68,11 +68,12 @@ Public Class SaveToForm
     End Sub
 
     Private Sub ChangeFolderButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeFolderButton.Click
-        Dim folderBrowser As New FolderBrowserDialog()
-        folderBrowser.SelectedPath = AcceptedDestinationFolder
+        Using folderBrowser As New FolderBrowserDialog()
+            folderBrowser.SelectedPath = AcceptedDestinationFolder
 
-        If folderBrowser.ShowDialog(Me) <> DialogResult.OK Then Return
-        DestinationFolderTextBox.Text = folderBrowser.SelectedPath
+            If folderBrowser.ShowDialog(Me) <> DialogResult.OK Then Return
+            DestinationFolderTextBox.Text = folderBrowser.SelectedPath
+        End Using
     End Sub
 
     Private Sub AcceptDialogButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AcceptDialogButton.Click

@@ -158,7 +158,7 @@ Public Class SearchUrlForm
             ' Cancel and the close box skip validation and leave the accepted values untouched.
             If DialogResult = Windows.Forms.DialogResult.OK Then
 
-                If UrlComboBox.Text.IndexOf(Uri.UriSchemeHttp) = -1 AndAlso UrlComboBox.Text.IndexOf(Uri.UriSchemeHttps) = -1 Then
+                If Not UrlComboBox.Text.StartsWith(Uri.UriSchemeHttp & "://", StringComparison.OrdinalIgnoreCase) AndAlso Not UrlComboBox.Text.StartsWith(Uri.UriSchemeHttps & "://", StringComparison.OrdinalIgnoreCase) Then
                     UrlComboBox.Text = Uri.UriSchemeHttp & "://" & UrlComboBox.Text
                 End If
 

@@ -58,6 +58,8 @@ Public Class CleanUpExtensionsForm
         For i As Integer = 0 To ExtensionCheckedListBox.Items.Count - 1
             If _acceptedExtensions.Count > 0 AndAlso Array.IndexOf(_acceptedExtensions, ExtensionCheckedListBox.Items(i)) <> -1 Then
                 ExtensionCheckedListBox.SetItemChecked(i, True)
+            Else
+                ExtensionCheckedListBox.SetItemChecked(i, False)
             End If
         Next i
     End Sub

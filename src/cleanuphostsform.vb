@@ -55,9 +55,10 @@ Public Class CleanUpHostsForm
     Public Sub RestoreAcceptedDialogValues()
         MatchOperatorComboBox.SelectedIndex = _acceptedMatchOperator - 1
         For i As Integer = 0 To HostCheckedListBox.Items.Count - 1
-            ' Restore only adds checks and never clears one.
             If _acceptedHosts.Count > 0 AndAlso Array.IndexOf(_acceptedHosts, HostCheckedListBox.Items(i)) <> -1 Then
                 HostCheckedListBox.SetItemChecked(i, True)
+            Else
+                HostCheckedListBox.SetItemChecked(i, False)
             End If
         Next i
     End Sub

@@ -7,7 +7,8 @@ Imports System.Threading
 
 ''' <summary>
 ''' A small site on 127.0.0.1, also reached as localhost: two pages that link each other, images in
-''' .png, .gif and .jpg, one image on the second host name and one broken image link.
+''' .png, .gif and .jpg, one image on the second host name and one broken image link. /slow.html,
+''' which no page links, answers after a second with a link to old.html.
 ''' </summary>
 Public NotInheritable Class TestSite
     Implements IDisposable
@@ -30,6 +31,7 @@ Public NotInheritable Class TestSite
         _files("/dir/b.gif") = MakeImage(200, 150, ImageFormat.Gif)
         _files("/c.jpg") = MakeImage(120, 300, ImageFormat.Jpeg)
         _files("/d.png") = MakeImage(30, 30, ImageFormat.Png)
+        _files("/slow.html") = Encoding.UTF8.GetBytes("<a href=""old.html"">old</a>")
 
         _listener.Prefixes.Add("http://127.0.0.1:" & Port & "/")
         _listener.Prefixes.Add("http://localhost:" & Port & "/")
@@ -56,6 +58,7 @@ Public NotInheritable Class TestSite
         Try
             While _listener.IsListening
                 Dim context As HttpListenerContext = _listener.GetContext()
+                If context.Request.Url.AbsolutePath = "/slow.html" Then Thread.Sleep(1000)
                 Dim body As Byte() = Nothing
                 If _files.TryGetValue(context.Request.Url.AbsolutePath, body) Then
                     context.Response.OutputStream.Write(body, 0, body.Length)

@@ -76,6 +76,10 @@ Namespace BackEnd
     Private _hostHistory As New List(Of String)()
 
     Private _crawlerThread As Thread = Nothing
+    ''' <summary>
+    ''' The worker that StopCrawler(False) let go; it may still be on its last page.
+    ''' </summary>
+    Private _stoppedCrawlerThread As Thread = Nothing
     Private _safeThreadAbort As Boolean = False
 
     ''' <summary>
@@ -102,6 +106,9 @@ Namespace BackEnd
       If Not startUri.IsAbsoluteUri Then Throw New UriFormatException("URI has to be absolute")
       ' Depth counts hosts beyond the start host; 0 keeps the crawl on the start host.
       If maxHostDepth < 0 Then Throw New ArgumentOutOfRangeException("Host depth can not have a negative amount")
+      ' A worker stopped without the finish event has to end before its queue and lists are reset,
+      ' or it would go on crawling beside the new one.
+      If Not _stoppedCrawlerThread Is Nothing Then _stoppedCrawlerThread.Join()
 
       'prepare the crawler context
       _maxHostDepth = maxHostDepth
@@ -130,8 +137,9 @@ Namespace BackEnd
       _safeThreadAbort = True
 
       ' With False, IsCrawling turns false at once and OnFinish finds no thread, so Finish is
-      ' never raised for this crawl.
+      ' never raised for this crawl; the next StartCrawler waits for the worker to end.
       If Not raiseFinishEvent Then
+        If Not _crawlerThread Is Nothing Then _stoppedCrawlerThread = _crawlerThread
         _crawlerThread = Nothing
       End If
 
