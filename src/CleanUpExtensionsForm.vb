@@ -4,7 +4,7 @@ Public Class CleanUpExtensionsForm
     Private _acceptedMatchOperator As MatchOperator
     Private _acceptedExtensions() As String
 
-    Public ReadOnly Property AcceptedMatchOperator() As DimensionMatchOperator
+    Public ReadOnly Property AcceptedMatchOperator() As MatchOperator
         Get
             Return _acceptedMatchOperator
         End Get

@@ -4,7 +4,7 @@ Public Class CleanUpHostsForm
     Private _acceptedMatchOperator As MatchOperator
     Private _acceptedHosts() As String
 
-    Public ReadOnly Property AcceptedMatchOperator() As DimensionMatchOperator
+    Public ReadOnly Property AcceptedMatchOperator() As MatchOperator
         Get
             Return _acceptedMatchOperator
         End Get
