@@ -45,7 +45,6 @@ Public Class SearchUrlForm
     Public Sub New(Optional ByVal urlHistoryFilename As String = "UrlHistory.data")
         Dim urlHistoryReader As StreamReader
         Dim urlHistoryStorageStream As FileStream = Nothing
-        Dim urlHistoryList As New List(Of String)
 
         InitializeComponent()
 
@@ -56,7 +55,7 @@ Public Class SearchUrlForm
                 urlHistoryReader = New StreamReader(urlHistoryStorageStream)
                 ' The history file holds one URL per CRLF-separated line; blank lines are dropped
                 ' on read.
-                UrlComboBox.Items.AddRange(CType(urlHistoryReader.ReadToEnd().Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries), Object()))
+                UrlComboBox.Items.AddRange(urlHistoryReader.ReadToEnd().Split(New String() {vbCrLf}, StringSplitOptions.RemoveEmptyEntries))
             Catch ex As Exception
                 Throw ex
             Finally
